@@ -174,7 +174,7 @@ Partial Public Class Form1
   Private Sub _KMH_MouseMove( _
         ByVal sender As Object _
       , ByVal e As OzKMHook.MyHookEventArgs _
-    )
+    ) Handles _KMH.MouseMove
     Try
       If Not Me Is Nothing _
       AndAlso Not _PB Is Nothing _

@@ -1,6 +1,36 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+#Region " New / Dispose "
+
+    ''' <summary> Builds the controls, then the mouse hook that Me_Load sets up </summary>
+    Public Sub New()
+        InitializeComponent()
+        _KMH = New OzKMHook.MyKeyMouseHook
+    End Sub
+
+    ''' <summary> Disposes the components </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+#End Region
+
+    Friend WithEvents _B_Clip As System.Windows.Forms.Button
+    Friend WithEvents _B_File As System.Windows.Forms.Button
+    Friend WithEvents _B_Img As System.Windows.Forms.Button
+    Friend WithEvents _B_SetRect As System.Windows.Forms.Button
+    Friend WithEvents _CbBx_SelMode As System.Windows.Forms.ComboBox
+    Friend WithEvents _ChkB_Loop As System.Windows.Forms.CheckBox
+    Friend WithEvents _ChkB_OutDrag As System.Windows.Forms.CheckBox
     Friend WithEvents _ChkB_TT As System.Windows.Forms.CheckBox
     Friend WithEvents _ChkB_Whl As System.Windows.Forms.CheckBox
     Friend WithEvents _ChkB_Zip As System.Windows.Forms.CheckBox

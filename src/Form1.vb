@@ -16,7 +16,7 @@ Partial Public Class Form1
 
 #Region " Me_Load Form Load "
 
-    Private Sub Me_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Me_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
             Me.Location = New Point(100, 100)
@@ -41,7 +41,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The status is first read once the form is shown, after Me_Load has set up _PB.
     ''' </summary>
-    Private Sub Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         _GetSts()
     End Sub
 
@@ -206,7 +206,7 @@ Partial Public Class Form1
 
 #Region " _B Button "
 
-    Private Sub _B_File_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _B_File_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_File.Click
         Dim _Algn As Integer
         Try
             If _Inz Then Exit Sub
@@ -246,7 +246,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _B_Clip_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _B_Clip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_Clip.Click
         Dim _Bmp As Bitmap
         Dim _Algn As Integer
         Try
@@ -293,7 +293,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _B_Img_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _B_Img_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_Img.Click
         Dim _Bmp As Bitmap
         Dim _Algn As Integer
         Try
@@ -337,7 +337,7 @@ Partial Public Class Form1
 
 #Region " Button Click "
 
-    Private Sub _B_Hcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _B_Hcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_Hcol.Click
         Try
             If _Inz Then Exit Sub
             ' The dialog's colour at close is applied to both the button and the viewer. The
@@ -351,7 +351,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _B_Lcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _B_Lcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_Lcol.Click
         Try
             If _Inz Then Exit Sub
             _ColDlg.ShowDialog()
@@ -363,7 +363,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _B_CCol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _B_CCol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_CCol.Click
         Try
             If _Inz Then Exit Sub
             _ColDlg.ShowDialog()
@@ -375,7 +375,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _B_SetRect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _B_SetRect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_SetRect.Click
         Try
             If _Inz Then Exit Sub
             ' The text boxes are converted to Integer implicitly. Empty or non-numeric text
@@ -391,28 +391,28 @@ Partial Public Class Form1
 
 #Region " _ChkB Checked Changed "
 
-    Private Sub _ChkB_InFit_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_InFit_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_InFit.CheckedChanged
         Try
             If _Inz Then Exit Sub
             ' Inner fit and outer fit exclude each other. Checking one clears the other;
             ' unchecking does not touch the other box.
+            _PB.OzInnerFit = _ChkB_InFit.Checked
             If _ChkB_InFit.Checked Then
                 _ChkB_OutFit.Checked = False
             End If
-            _PB.OzInnerFit = _ChkB_InFit.Checked
             _GetSts()
         Catch ex As Exception
             _LogOut(ex)
         End Try
     End Sub
 
-    Private Sub _ChkB_OutFit_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_OutFit_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_OutFit.CheckedChanged
         Try
             If _Inz Then Exit Sub
+            _PB.OzOuterFit = _ChkB_OutFit.Checked
             If _ChkB_OutFit.Checked Then
                 _ChkB_InFit.Checked = False
             End If
-            _PB.OzOuterFit = _ChkB_OutFit.Checked
             _GetSts()
         Catch ex As Exception
             _LogOut(ex)
@@ -427,7 +427,7 @@ Partial Public Class Form1
             _LogOut(ex)
         End Try
     End Sub
-    Private Sub _ChkB_AlwMov_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_AlwMov_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_AlwMov.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowKeyMove = _ChkB_AlwMov.Checked
@@ -437,7 +437,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Comnt_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Comnt_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Comnt.CheckedChanged
         Try
             ' The tooltip box can only be used while comments are on. This enabling runs even
             ' during _Inz, so the controls match the loaded state.
@@ -461,7 +461,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Mnu_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Mnu_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Mnu.CheckedChanged
         Try
             ' Reset, clear and paste depend on the menu. Their boxes are enabled with it even
             ' during _Inz; only the push to _PB is skipped.
@@ -476,7 +476,7 @@ Partial Public Class Form1
             _LogOut(ex)
         End Try
     End Sub
-    Private Sub _ChkB_Reset_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Reset_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Reset.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowReset = _ChkB_Reset.Checked
@@ -486,7 +486,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Clr_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Clr_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Clr.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowClear = _ChkB_Clr.Checked
@@ -495,7 +495,7 @@ Partial Public Class Form1
             _LogOut(ex)
         End Try
     End Sub
-    Private Sub _ChkB_Paste_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Paste_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Paste.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowPaste = _ChkB_Paste.Checked
@@ -505,7 +505,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Sel_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Sel_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Sel.CheckedChanged
         Try
             ' Clipboard copy, outer drag and dotted line only apply while selecting is allowed, so
             ' their boxes follow this one.
@@ -520,7 +520,7 @@ Partial Public Class Form1
             _LogOut(ex)
         End Try
     End Sub
-    Private Sub _ChkB_Dot_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Dot_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Dot.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzDotLine = _ChkB_Dot.Checked
@@ -530,7 +530,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Clip_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Clip_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Clip.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowCopyClipBoard = _ChkB_Clip.Checked
@@ -541,7 +541,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_Outer_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_Outer_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_Outer.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzAllowOuterDrag = _ChkB_Outer.Checked
@@ -551,7 +551,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _ChkB_OutDrag_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _ChkB_OutDrag_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ChkB_OutDrag.CheckedChanged
         Try
             If _Inz Then Exit Sub
             _PB.OzDragOuter = _ChkB_OutDrag.Checked
@@ -569,13 +569,13 @@ Partial Public Class Form1
     ''' This has no _Inz guard, so it also runs during setup. Index 0 is After and index 1 is New.
     ''' Any other index, such as -1 with nothing selected, leaves the mode unchanged.
     ''' </summary>
-    Private Sub _CbBx_SelMode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _CbBx_SelMode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _CbBx_SelMode.TextChanged
         Try
             Select Case _CbBx_SelMode.SelectedIndex
                 Case 0
-                    _PB.OzSelectMode = _EnumSelMode.After
+                    _PB.OzSelectMode = _EnumSelMode.DragMode
                 Case 1
-                    _PB.OzSelectMode = _EnumSelMode.[New]
+                    _PB.OzSelectMode = _EnumSelMode.PointMode
 
             End Select
         Catch ex As Exception
