@@ -147,21 +147,19 @@ Public Class OzPB
                 Case "*"
                 Case ""
                     _SetSrc(Nothing, value)
-                Case "#"
-                    Dim _Clip As Image = Clipboard.GetImage
-                    If _Clip Is Nothing Then
-                        Throw New ApplicationException("クリップボードに画像がありません")
-                    End If
-                    _SetSrc(New Bitmap(_Clip), value)
                 Case Else
                     Dim _Bmp As Bitmap
                     Try
-                        ' A copy, so that the file is not kept open.
-                        Using _Ld As New Bitmap(value)
-                            _Bmp = New Bitmap(_Ld)
-                        End Using
+                        If value = "#" Then
+                            _Bmp = New Bitmap(Clipboard.GetImage)
+                        Else
+                            ' A copy, so that the file is not kept open.
+                            Using _Ld As New Bitmap(value)
+                                _Bmp = New Bitmap(_Ld)
+                            End Using
+                        End If
                     Catch ex As Exception
-                        Throw New ApplicationException("画像を読み込めません : " & value, ex)
+                        Throw New ApplicationException(If(value = "#", "クリップボードに画像がありません", "画像を読み込めません : " & value), ex)
                     End Try
                     _SetSrc(_Bmp, value)
             End Select
