@@ -416,7 +416,7 @@ Partial Public Class Form1
 
         For k As Integer = 0 To 9
           Using Bmp As New Bitmap(800, 600)
-          Using G As Graphics = Graphics.FromImage(Bmp)
+          Using G As Graphics = Graphics.FromImage(Bmp), Fnt As New Font("MS GOTHIC", 20, FontStyle.Bold)
             Try
               Src = CSng((9 - k) * 0.1)
               Dst = CSng((k + 1) * 0.1)
@@ -433,7 +433,7 @@ Partial Public Class Form1
               attr.SetColorMatrix(Mtx)
               G.DrawImage( _
                 Bmp2, New Rectangle(0, 0, 800, 600), 0, 0, 800, 600, GraphicsUnit.Pixel, attr)
-              G.DrawString(i.ToString & " " & k.ToString, New Font("MS GOTHIC", 20, FontStyle.Bold), Brushes.Red, 20, 20)
+              G.DrawString(i.ToString & " " & k.ToString, Fnt, Brushes.Red, 20, 20)
               _PB.OzSrcBitmap = Bmp
               _PB.Invalidate()
               ' Pumps messages so the invalidated _PB repaints each frame before the next one is

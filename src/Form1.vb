@@ -54,14 +54,15 @@ Partial Public Class Form1
             ' Every handler leaves early while _Inz is set, so that filling the controls during
             ' setup does not push values back into _PB.
             If _Inz Then Exit Sub
-            _L_File.Text = e.ImageFile
 
             '''<summary>
             '''    Not interlocked with the worker thread, it is set
             '''</summary>
             If Me.InvokeRequired Then
+                Me.Invoke(New MethodInvoker(Sub() _L_File.Text = e.ImageFile))
                 Me.Invoke(New _Dlg(AddressOf _GetSts))
             Else
+                _L_File.Text = e.ImageFile
                 _GetSts()
             End If
             ' Focus goes back to the viewer after each change, so that wheel and key input keep
@@ -340,9 +341,9 @@ Partial Public Class Form1
     Private Sub _B_Hcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_Hcol.Click
         Try
             If _Inz Then Exit Sub
-            ' The dialog's colour at close is applied to both the button and the viewer. The
-            ' button back colour mirrors the viewer setting.
-            _ColDlg.ShowDialog()
+            ' The dialog's colour at OK is applied to both the button and the viewer; Cancel
+            ' changes nothing. The button back colour mirrors the viewer setting.
+            If _ColDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             _B_Hcol.BackColor = _ColDlg.Color
             _PB.OzGripHandleColor = _ColDlg.Color
             _GetSts()
@@ -354,7 +355,7 @@ Partial Public Class Form1
     Private Sub _B_Lcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_Lcol.Click
         Try
             If _Inz Then Exit Sub
-            _ColDlg.ShowDialog()
+            If _ColDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             _B_Lcol.BackColor = _ColDlg.Color
             _PB.OzSelectedRectangleColor = _ColDlg.Color
             _GetSts()
@@ -366,7 +367,7 @@ Partial Public Class Form1
     Private Sub _B_CCol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_CCol.Click
         Try
             If _Inz Then Exit Sub
-            _ColDlg.ShowDialog()
+            If _ColDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             _B_CCol.BackColor = _ColDlg.Color
             _PB.OzCommentColor = _ColDlg.Color
             _GetSts()

@@ -70,6 +70,18 @@ Public Class SelectionTests
             F._ChkB_Dot.Checked = True
             Bmp = _Shot(F._PB)
             Assert.Contains(Enumerable.Range(120, 40).Select(Function(X) Bmp.GetPixel(X, 100).ToArgb), Function(C) C <> Color.Lime.ToArgb)
+            ' The 枠 button's colour dialog, cancelled, leaves the frame's colour as it was.
+            Using T As New Timer With {.Interval = 100}
+                AddHandler T.Tick, Sub()
+                                       For Each D As Form In Application.OpenForms.OfType(Of Form).Where(Function(W) W IsNot F).ToList
+                                           D.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+                T.Start()
+                F._B_Lcol.PerformClick()
+            End Using
+            Assert.Equal(Color.Lime.ToArgb, F._PB.OzSelectedRectangleColor.ToArgb)
+            Assert.Equal(Color.Lime.ToArgb, F._B_Lcol.BackColor.ToArgb)
         End Using
     End Sub
 

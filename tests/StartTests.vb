@@ -20,6 +20,26 @@ Public Class StartTests
         End Using
     End Sub
 
+    ''' <summary> The file event raised off the UI thread still sets the label and reads the status </summary>
+    <Fact>
+    Public Sub _FileEvent_FromAWorkerThread_SetsTheLabelAndTheStatus()
+        Control.CheckForIllegalCrossThreadCalls = True
+        Using F As Form1 = _Start()
+            F._B_File.PerformClick()
+            F._L_Scl.Text = ""
+            Dim _Event As [Delegate] = CType(GetType(OzPB).GetField("OzImageFileChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F._PB), [Delegate])
+            Dim _T As New Threading.Thread(Sub() _Event.DynamicInvoke(F._PB, New OzPB.OzImageFileChangedEventArgs("other.jpg")))
+            Assert.Equal("", _Log(Sub()
+                                      _T.Start()
+                                      While _T.IsAlive
+                                          _Pump()
+                                      End While
+                                  End Sub))
+            Assert.Equal("other.jpg", F._L_File.Text)
+            Assert.Equal(F._PB.OzCurrentScale.ToString, F._L_Scl.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub _ImgButton_ShowsTest3AsABitmap()
         Using F As Form1 = _Start()
