@@ -124,20 +124,19 @@ Partial Public Class Form1
             , _RB_CW.CheckedChanged _
             , _RB_R.CheckedChanged
     Try
-      Dim Sender2 As RadioButton = CType(sender, RadioButton)
+      Dim RB As RadioButton = CType(sender, RadioButton)
       ' Unchecking the previous button also raises CheckedChanged. Only the newly checked button
       ' is applied.
-      If _Inz OrElse Not Sender2.Checked Then Return
-      Dim Name As String = Sender2.Name
+      If _Inz OrElse Not RB.Checked Then Return
       ' These cases match on the control's Name. If a button is renamed without updating its case,
       ' the event is ignored.
-      Select Case Name
-        Case "_RB_T" : _PB.OzAlignTop = Sender2.Checked
-        Case "_RB_CH" : _PB.OzAlignHightCenter = Sender2.Checked
-        Case "_RB_B" : _PB.OzAlignBottom = Sender2.Checked
-        Case "_RB_L" : _PB.OzAlignLeft = Sender2.Checked
-        Case "_RB_CW" : _PB.OzAlignWidthCenter = Sender2.Checked
-        Case "_RB_R" : _PB.OzAlignRight = Sender2.Checked
+      Select Case RB.Name
+        Case "_RB_T" : _PB.OzAlignTop = RB.Checked
+        Case "_RB_CH" : _PB.OzAlignHightCenter = RB.Checked
+        Case "_RB_B" : _PB.OzAlignBottom = RB.Checked
+        Case "_RB_L" : _PB.OzAlignLeft = RB.Checked
+        Case "_RB_CW" : _PB.OzAlignWidthCenter = RB.Checked
+        Case "_RB_R" : _PB.OzAlignRight = RB.Checked
       End Select
       _GetSts()
     Catch ex As Exception
@@ -154,16 +153,15 @@ Partial Public Class Form1
             , _RB_RotV.CheckedChanged _
             , _RB_RotNon.CheckedChanged
     Try
-      Dim Sender2 As RadioButton = CType(sender, RadioButton)
-      If _Inz OrElse Not Sender2.Checked Then Return
-      Debug.WriteLine(Sender2.Name & Sender2.Checked.ToString)
-      Dim Name As String = Sender2.Name
-      Select Case Name
-        Case "_RB_RotL" : _PB.OzRotateLeft = Sender2.Checked
-        Case "_RB_RotR" : _PB.OzRotateRight = Sender2.Checked
-        Case "_RB_RotH" : _PB.OzFlipHorizontal = Sender2.Checked
-        Case "_RB_RotV" : _PB.OzFlipVertical = Sender2.Checked
-        Case "_RB_RotNon" : _PB.OzNoRotation = Sender2.Checked
+      Dim RB As RadioButton = CType(sender, RadioButton)
+      If _Inz OrElse Not RB.Checked Then Return
+      Debug.WriteLine(RB.Name & RB.Checked.ToString)
+      Select Case RB.Name
+        Case "_RB_RotL" : _PB.OzRotateLeft = RB.Checked
+        Case "_RB_RotR" : _PB.OzRotateRight = RB.Checked
+        Case "_RB_RotH" : _PB.OzFlipHorizontal = RB.Checked
+        Case "_RB_RotV" : _PB.OzFlipVertical = RB.Checked
+        Case "_RB_RotNon" : _PB.OzNoRotation = RB.Checked
       End Select
       _GetSts()
     Catch ex As Exception
@@ -411,7 +409,6 @@ Partial Public Class Form1
 
         Catch ex As Exception
           _LogOut(ex)
-        Finally
         End Try
 
         For k As Integer = 0 To 9

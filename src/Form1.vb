@@ -208,7 +208,7 @@ Partial Public Class Form1
 #Region " _B Button "
 
     Private Sub _B_File_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_File.Click
-        Dim _Algn As Integer
+        Dim _Pass As Integer
         Try
             If _Inz Then Exit Sub
             _StsMsg3.Text = ""
@@ -217,8 +217,8 @@ Partial Public Class Form1
             ' The stress loop runs 101 loads, from 0 to 100. Even passes load test2.jpg and odd
             ' passes load test1.jpg, so it starts and ends on test2.jpg.
             If _ChkB_Loop.Checked Then
-                For _Algn = 0 To 100
-                    If (_Algn Mod 2) = 1 Then
+                For _Pass = 0 To 100
+                    If (_Pass Mod 2) = 1 Then
                         _PB.OzImageFile = "test1.jpg"
                     Else
                         _PB.OzImageFile = "test2.jpg"
@@ -227,7 +227,7 @@ Partial Public Class Form1
                     ' it the form stays frozen until the loop ends.
                     Application.DoEvents()
                     _L_File.Text = _PB.OzImageFile
-                    _StsMsg3.Text = _Algn.ToString
+                    _StsMsg3.Text = _Pass.ToString
                     ' The loop keeps the message loop busy, so the status strip is repainted by
                     ' hand to show the pass count.
                     _Sts.Refresh()
@@ -249,14 +249,14 @@ Partial Public Class Form1
 
     Private Sub _B_Clip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_Clip.Click
         Dim _Bmp As Bitmap
-        Dim _Algn As Integer
+        Dim _Pass As Integer
         Try
             If _Inz Then Exit Sub
             _StsMsg3.Text = ""
             _Sts.Refresh()
             If _ChkB_Loop.Checked Then
-                For _Algn = 0 To 100
-                    If (_Algn Mod 2) = 1 Then
+                For _Pass = 0 To 100
+                    If (_Pass Mod 2) = 1 Then
                         _Bmp = New Bitmap("test1.jpg")
                         ' SetImage puts its own copy of the image on the clipboard, so the bitmap
                         ' can be disposed right after.
@@ -272,7 +272,7 @@ Partial Public Class Form1
                     _PB.OzImageFile = "#"
                     Application.DoEvents()
                     _L_File.Text = _PB.OzImageFile
-                    _StsMsg3.Text = _Algn.ToString
+                    _StsMsg3.Text = _Pass.ToString
                     _Sts.Refresh()
                     _GetSts()
                 Next
@@ -296,14 +296,14 @@ Partial Public Class Form1
 
     Private Sub _B_Img_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _B_Img.Click
         Dim _Bmp As Bitmap
-        Dim _Algn As Integer
+        Dim _Pass As Integer
         Try
             If _Inz Then Exit Sub
             _StsMsg3.Text = ""
             _Sts.Refresh()
             If _ChkB_Loop.Checked Then
-                For _Algn = 0 To 100
-                    If (_Algn Mod 2) = 1 Then
+                For _Pass = 0 To 100
+                    If (_Pass Mod 2) = 1 Then
                         _Bmp = New Bitmap("test1.jpg")
                     Else
                         _Bmp = New Bitmap("test2.jpg")
@@ -314,7 +314,7 @@ Partial Public Class Form1
                     Application.DoEvents()
                     _Bmp.Dispose()
                     _L_File.Text = _PB.OzImageFile
-                    _StsMsg3.Text = _Algn.ToString
+                    _StsMsg3.Text = _Pass.ToString
                     _Sts.Refresh()
                     _GetSts()
                 Next
