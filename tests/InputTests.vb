@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary> The jobs of the wheel, keys and menu issue, through Form1, with the rules they rest on </summary>
+''' <summary> The wheel, keys, menu, drop, drag-out and comment, through Form1, with the rules they rest on </summary>
 Public Class InputTests
 
     ''' <summary> A private member of the viewer (its menu, its tooltip) </summary>

@@ -1,4 +1,4 @@
-''' <summary> The jobs of the selection issue, through Form1, then the rules they rest on </summary>
+''' <summary> The selection, through Form1, then the rules it rests on </summary>
 Public Class SelectionTests
 
     ''' <summary> Test1 at scale 1 from the top-left corner: client points are image points </summary>

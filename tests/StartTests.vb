@@ -1,4 +1,4 @@
-''' <summary> The jobs of the build and start issue, through Form1 </summary>
+''' <summary> The build and the start, through Form1 </summary>
 Public Class StartTests
 
     <Fact>

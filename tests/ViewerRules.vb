@@ -1,4 +1,4 @@
-''' <summary> The rules of the viewer's image source and layout that the jobs rest on </summary>
+''' <summary> The rules of the viewer's image source and layout </summary>
 Public Class ViewerRules
 
     Private Function _Viewer(ByVal _File As String) As OzPB
